@@ -22,6 +22,8 @@ Public Class Form1
         sVersion &= String.Format("Version {0}- 2015 ", My.Application.Info.Version.ToString)
         Me.Text = "         Fabrikam Support| " & sVersion
         lblTitle.Text = "         Fabrikam Support| " & sVersion
+        ' optAll's CheckedChanged ran inside InitializeComponent before its Name was set.
+        sSender = optAll.Name
         ' Passed as a plain string, so it must stay equal to optAll's Name.
         GetInformation("optAll")
     End Sub

@@ -27,6 +27,12 @@ Module modFunctions
     ''' </summary>
     Public allowCoolMove As Boolean = False
 
+    Public Sub mDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        myCoolPoint = New Point(e.X, e.Y)
+        allowCoolMove = True
+        sender.Cursor = Cursors.SizeAll
+    End Sub
+
     ''' <summary>
     ''' sender is late-bound, so an object without a Cursor property fails here at run time.
     ''' </summary>
