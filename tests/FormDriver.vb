@@ -13,6 +13,15 @@ Module FormDriver
     End Function
 
     ''' <summary>
+    ''' Writes the machine's WMI data, which the WMI stand-in reads from the file in WMI_DATA.
+    ''' </summary>
+    Sub UseMachine(ByVal sData As String)
+        Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "SystemInformation.Tests.wmi")
+        IO.File.WriteAllText(sFile, sData)
+        Environment.SetEnvironmentVariable("WMI_DATA", sFile)
+    End Sub
+
+    ''' <summary>
     ''' Clicks a button, or chooses an option, by its name.
     ''' </summary>
     Sub Click(ByVal frm As Form, ByVal sControl As String)
