@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class StartTests
 
     Private ReadOnly AllSections() As String = {"Opratings System||", "Computer System||", "Hard Drives (HDD) status||", _
