@@ -30,6 +30,28 @@ Module FormDriver
     End Sub
 
     ''' <summary>
+    ''' Clicks a button that opens the modal message box, and presses the box's button sAnswer
+    ''' from a timer. Gives the texts that the box showed.
+    ''' </summary>
+    Function ClickAndAnswer(ByVal frm As Form, ByVal sButton As String, ByVal sAnswer As String) As String
+        Dim sShown As String = Nothing
+        Dim tmrAnswer As New Timer With {.Interval = 100}
+        AddHandler tmrAnswer.Tick, _
+            Sub()
+                Dim frmMessage = Application.OpenForms.OfType(Of SystemInformation.ShowMessage).FirstOrDefault()
+                If frmMessage Is Nothing Then Return
+                tmrAnswer.Stop()
+                sShown = String.Join("|", frmMessage.Controls.OfType(Of Label).Select(Function(lbl) lbl.Text.Trim()))
+                Dim cmdAnswer As Object = frmMessage.Controls.OfType(Of Button).Single(Function(cmd) cmd.Text = sAnswer)
+                cmdAnswer.PerformClick()
+            End Sub
+        tmrAnswer.Start()
+        Click(frm, sButton)
+        tmrAnswer.Dispose()
+        Return sShown
+    End Function
+
+    ''' <summary>
     ''' The grid's rows, each as its three cells joined by "|".
     ''' </summary>
     Function GridRows(ByVal frm As Form) As List(Of String)
