@@ -166,7 +166,7 @@ Public Class Form1
                                           sBody, _
                                           "smtp.vevida.com", _
                                           "25", _
-                                          "info@fabrikam.example", "YOUR_SMTP_PASSWORD", _
+                                          System.Configuration.ConfigurationManager.AppSettings("SmtpUser"), System.Configuration.ConfigurationManager.AppSettings("SmtpPassword"), _
                                           "", True)
 
 
@@ -223,7 +223,7 @@ Public Class Form1
             For Each objMgmt As System.Management.ManagementObject In objOS.Get
                 AddToGrid(" ", "OS Name", objMgmt("name").ToString, False)
                 AddToGrid(" ", "OS Version", objMgmt("version").ToString, False)
-                AddToGrid(" ", "System Type", objMgmt("csname").ToString, False)
+                AddToGrid(" ", "Computer Name", objMgmt("csname").ToString, False)
                 ' Kept in a field so Processor can repeat it; it is only set once OperatingSystem
                 ' has run, which the All order guarantees.
                 WindowsDirectory = objMgmt("windowsdirectory").ToString
@@ -355,7 +355,7 @@ Public Class Form1
             For Each objMgmt As System.Management.ManagementObject In objVD.Get
 
                 AddToGrid(" ", "Video device ", objMgmt("Description").ToString, False)
-                AddToGrid(" ", "Current resolutie", objMgmt("CurrentVerticalResolution").ToString & " x " & objMgmt("CurrentHorizontalResolution").ToString, False)
+                AddToGrid(" ", "Current resolutie", objMgmt("CurrentHorizontalResolution").ToString & " x " & objMgmt("CurrentVerticalResolution").ToString, False)
             Next
 
         Catch excError As Exception

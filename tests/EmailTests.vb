@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Email sends the grid through the SMTP server that App.config names: Debian's aiosmtpd on
-''' 127.0.0.1:2525, which keeps each message in a Maildir.
+''' 127.0.0.1:2525, which keeps each message in a Maildir and takes only the account that App.config names.
 ''' </summary>
 Public Class EmailTests
 
@@ -11,8 +11,12 @@ Public Class EmailTests
     <Fact>
     Public Sub EmailSendsTheGridAsAnHtmlTable()
         Dim sMaildir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-        Dim Server = Process.Start(New ProcessStartInfo("/usr/bin/python3", _
-            "-m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox " & sMaildir) With {.UseShellExecute = False})
+        Dim sServer As String = "import sys, time; from aiosmtpd.controller import Controller; from aiosmtpd.handlers import Mailbox; " & _
+            "from aiosmtpd.smtp import AuthResult; Controller(Mailbox(sys.argv[1]), hostname='127.0.0.1', port=2525, " & _
+            "auth_required=True, auth_require_tls=False, authenticator=lambda server, session, envelope, mechanism, data: " & _
+            "AuthResult(success=(data.login, data.password) == (b'mailtest', b'mailtest-password'))).start(); time.sleep(600)"
+        Dim Server = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-W ignore -c """ & sServer & """ " & sMaildir) _
+                                   With {.UseShellExecute = False})
         Try
             WaitUntilListening(2525)
             Using frm = ShowForm1()

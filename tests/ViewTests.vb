@@ -78,7 +78,7 @@ Default=True
     End Sub
 
     <Theory>
-    <InlineData("optOperatingSystem", "Opratings System||", "|OS Name|Windows Test|C:\WIN", "|OS Version|10.0.1", "|System Type|PC1", _
+    <InlineData("optOperatingSystem", "Opratings System||", "|OS Name|Windows Test|C:\WIN", "|OS Version|10.0.1", "|Computer Name|PC1", _
                 "|Windows Directory|C:\WIN", "Windows properties||", "|Windows Product Key|N/A", "|Windows Product Id|N/A")>
     <InlineData("optComputerSystem", "Computer System||", "|Computer Name|PC1", "|Computer Manufacturer|Maker", "|Computer Model|M7", _
                 "|System Type|x64-based PC", "|System Family|Family", "|Total Physical Memory (Byte)|1024", _
@@ -91,8 +91,8 @@ Default=True
     <InlineData("optProcessor", "Processor status||", "|Processor Family|CPU A", "|Processor Family|CPU B", _
                 "|Windows Directory|C:\WIN", "|System Family|Family")>
     <InlineData("optSoundDrive", "Sound drive status||", "|Sound Device|Sound A", "|Sound Device|Sound B")>
-    <InlineData("optVideoControl", "Video drive status||", "|Video device|Video A", "|Current resolutie|768 x 1024", _
-                "|Video device|Video B", "|Current resolutie|1080 x 1920")>
+    <InlineData("optVideoControl", "Video drive status||", "|Video device|Video A", "|Current resolutie|1024 x 768", _
+                "|Video device|Video B", "|Current resolutie|1920 x 1080")>
     <InlineData("optNetwork", "Netwerk information||", "|Netwerk (01)|Net A", "|Netwerk (02)|Net B")>
     <InlineData("optOnboard", "Onboard Devices Status||", "|Video (Active)|Board Video", "|Ethernet (Not active)|Board LAN", _
                 "|Sound (Not active)|Board Sound")>
