@@ -1,6 +1,5 @@
 Public Class Form1
     Dim objMain As main
-    Dim sLeft As String = ""
     Dim sSender As String = ""
 
     Private Sub lblTitle_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblTitle.MouseDown
@@ -145,8 +144,6 @@ Public Class Form1
 
     Private Sub cmdEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEmail.Click
         Dim sMessage As String = ""
-        Dim emailMessage As New System.Net.Mail.MailMessage()
-        Dim SMTP As New System.Net.Mail.SmtpClient()
         Dim bemail As Boolean = False
         objMain = New main()
 
@@ -245,7 +242,6 @@ Public Class Form1
     Dim objSD As System.Management.ManagementObjectSearcher
     Dim objVD As System.Management.ManagementObjectSearcher
     Dim objPR As System.Management.ManagementObjectSearcher
-    Dim objMgmt As System.Management.ManagementObject
     Dim WindowsDirectory As String = ""
     Dim SystemFamily As String
     Private Sub ComputerSystem()
@@ -368,7 +364,6 @@ Public Class Form1
         Try
             Dim counts As Integer = 1
             Dim nesSearcher As New System.Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_NetworkAdapter")
-            Dim LabelText As String = ""
             AddToGrid("Netwerk information", " ", " ", True)
             For Each queryObject As System.Management.ManagementObject In nesSearcher.Get()
                 ' Pads the counter to two digits: 1 gives "01", 12 stays "12", 100 stays "100".
@@ -383,16 +378,6 @@ Public Class Form1
     Public Sub sGetXPKey()
 
         Dim sValueName As String = "DigitalProductId"
-        Dim sValue As String = ""
-        Dim sKeys() As String = New String(24) {}
-        Dim sLetters() As String = New String(15) {}
-        Dim sKey() As String = New String(30) {}
-        Dim ProductKey As String = ""
-        Dim i%
-        Dim iStartValue As Integer = 52
-        Dim iEndValue As Integer = 67
-        Dim sChars As String = ""
-        Dim iByteLen As Integer = 29
         Const sRegKey As String = "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\"
         Dim sWindowsProductKey As String
         Dim sWindowsProductId As String
@@ -466,7 +451,6 @@ Public Class Form1
 
         Try
             Dim nesSearcher As New System.Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Printer")
-            Dim LabelText As String = ""
             AddToGrid("Installed Printers ", " ", " ", True)
             For Each queryObject As System.Management.ManagementObject In nesSearcher.Get()
                 sPrinter = queryObject("Caption").ToString
