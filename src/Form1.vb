@@ -11,14 +11,13 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub lblTitle_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblTitle.MouseUp, lblTitle.MouseUp
+    Private Sub lblTitle_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblTitle.MouseUp
         mUp(sender)
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         objMain = New main()
-        Dim sVersion As String = ""
-        sVersion &= String.Format("Version {0}- 2015 ", My.Application.Info.Version.ToString)
+        Dim sVersion As String = String.Format("Version {0}- 2015 ", My.Application.Info.Version.ToString)
         Me.Text = "         Fabrikam Support| " & sVersion
         lblTitle.Text = "         Fabrikam Support| " & sVersion
         ' optAll's CheckedChanged ran inside InitializeComponent before its Name was set.
@@ -95,8 +94,7 @@ Public Class Form1
 #Region "Email"
 
     Private Sub CreateEmailText()
-        Dim sb As System.Text.StringBuilder = Nothing
-        sb = New System.Text.StringBuilder
+        Dim sb As New System.Text.StringBuilder
         ' Marks the All option, which only updates its image and the remembered sender; the grid
         ' is not rebuilt here, so the table holds the rows currently shown.
         If optAll.Checked = False Then
